@@ -121,6 +121,25 @@ Public Class MRMain
         End If
     End Sub
 
+    Public Sub Draw_Arrows()
+        'Draw an arrow at both ends of every row and column, in the zones where MouseDown looks for clicks.
+        Dim W_p, H_p, i, xq, yq As Integer
+        Dim Arrow_brush As New SolidBrush(Color.DarkBlue)
+
+        W_p = Pic_buf.Image.Width / (SQ_Size + 1)           'Calculate the width of the squares
+        H_p = Pic_buf.Image.Height / (SQ_Size + 1)          'Calculate the height of the squares
+        For i = 0 To SQ_Size
+            yq = 25 + (H_p * i)
+            xq = 25 + (W_p * i)
+            'left and right arrows
+            Game_OBJ.FillPolygon(Arrow_brush, New Point() {New Point(5, yq + H_p \ 2), New Point(25, yq + 2), New Point(25, yq + H_p - 2)})
+            Game_OBJ.FillPolygon(Arrow_brush, New Point() {New Point(Pic_Game.Image.Width - 5, yq + H_p \ 2), New Point(Pic_Game.Image.Width - 25, yq + 2), New Point(Pic_Game.Image.Width - 25, yq + H_p - 2)})
+            'up and down arrows
+            Game_OBJ.FillPolygon(Arrow_brush, New Point() {New Point(xq + W_p \ 2, 5), New Point(xq + 2, 25), New Point(xq + W_p - 2, 25)})
+            Game_OBJ.FillPolygon(Arrow_brush, New Point() {New Point(xq + W_p \ 2, Pic_Game.Image.Height - 5), New Point(xq + 2, Pic_Game.Image.Height - 25), New Point(xq + W_p - 2, Pic_Game.Image.Height - 25)})
+        Next i
+    End Sub
+
     Private Sub Pic_Game_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_Game.MouseDown
         Dim W_p, H_p, i, xq, yq As Integer
         Dim x, y As Integer
