@@ -260,12 +260,12 @@ Partial Class MRMain
         '
         'c2
         '
-        Me.c2.Text = "Date"
+        Me.c2.Text = "Moves"
         Me.c2.Width = 69
         '
         'c3
         '
-        Me.c3.Text = "Moves"
+        Me.c3.Text = "Date"
         Me.c3.Width = 69
         '
         't4

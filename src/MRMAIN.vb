@@ -352,7 +352,7 @@ Public Class MRMain
     End Sub
 
     Private Sub M_Game_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_Save.Click
-        Dim dir1 As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        Dim dir1 As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim dr As DialogResult
         dr = MRSave1.ShowDialog
         If dr = DialogResult.OK Then
@@ -493,8 +493,8 @@ Public Class MRMain
         Dim archivo, dir1 As String
         Try
             'If the file is there
-            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-            dir1 = dir1 & "\images\"
+            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            dir1 = dir1 & Path.DirectorySeparatorChar & "images" & Path.DirectorySeparatorChar
             List_Files.Items.Clear()
             archivos = System.IO.Directory.GetFiles(dir1)
             For Each file_i In archivos
@@ -518,8 +518,8 @@ Public Class MRMain
     Private Sub b_background_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_background.Click
         Dim dir1 As String
         If List_Files.SelectedIndices.Count > 0 Then
-            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-            dir1 = dir1 & "\images\" & List_Files.Items.Item(List_Files.SelectedIndices(0)).Text
+            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            dir1 = dir1 & Path.DirectorySeparatorChar & "images" & Path.DirectorySeparatorChar & List_Files.Items.Item(List_Files.SelectedIndices(0)).Text
             ' Only the game picture changes here. The preview and label were already set when the
             ' item was selected.
             Pic_buf.Image = New Bitmap(dir1)
@@ -533,8 +533,8 @@ Public Class MRMain
     Private Sub List_Files_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List_Files.SelectedIndexChanged
         Dim dir1 As String
         If List_Files.SelectedIndices.Count > 0 Then
-            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
-            dir1 = dir1 & "\images\" & List_Files.Items.Item(List_Files.SelectedIndices(0)).Text
+            dir1 = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            dir1 = dir1 & Path.DirectorySeparatorChar & "images" & Path.DirectorySeparatorChar & List_Files.Items.Item(List_Files.SelectedIndices(0)).Text
             ' Selecting an item only previews it. The game picture changes only with Set
             ' Background.
             Pic_Sample.Image = New Bitmap(dir1)
