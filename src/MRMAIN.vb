@@ -362,7 +362,7 @@ Public Class MRMain
     End Sub
 
     Public Sub Save_Game(ByVal filename1 As String)
-        Dim FileW As StreamWriter
+        Dim FileW As StreamWriter = Nothing
         Dim Line As String
         Dim x, y As Integer
         Try
@@ -392,6 +392,9 @@ Public Class MRMain
         Catch ex As Exception
             ' There was an error 
             ' when Trying To Save the file 
+            MsgBox("Error saving file " & filename1)
+        Finally
+            If FileW IsNot Nothing Then FileW.Close()
         End Try
     End Sub
 
@@ -408,7 +411,7 @@ Public Class MRMain
     End Sub
 
     Public Sub Load_Game(ByVal filename1 As String)
-        Dim filer As StreamReader
+        Dim filer As StreamReader = Nothing
         Dim Line As String
         Dim x, y As Integer
         Dim xa() As String
@@ -465,6 +468,9 @@ Public Class MRMain
         Catch ex As Exception
             ' There was an error 
             ' when Trying To Load the file 
+            MsgBox("Error loading file " & filename1)
+        Finally
+            If filer IsNot Nothing Then filer.Close()
         End Try
     End Sub
 
