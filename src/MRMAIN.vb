@@ -5,6 +5,7 @@ Public Class MRMain
     Dim SQ(9, 9) As Integer                 'Square cross data
     Dim XQ, YQ As Integer                   'Current dimension
     Dim MovesX As Integer                   'Moves of the current game
+    Dim Image_in_use As String = "Image:"   'Picture of the current game, as Save_Game writes it
 
     Private Sub MRMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim t As ListView
@@ -374,7 +375,7 @@ Public Class MRMain
             FileW.WriteLine("CALVINEX CrossPuzzle 1.0")                   'Type of file
             FileW.WriteLine("Size: " & SQ_Size + 1)             'Size of file.
             FileW.WriteLine("Moves: " & MovesX)                 'Moves
-            FileW.WriteLine(L_image.Text)                       'Image in use
+            FileW.WriteLine(Image_in_use)                       'Image in use
 
             Line = ""
             For y = 0 To SQ_Size
@@ -450,6 +451,7 @@ Public Class MRMain
                 Else
                     Pic_buf.Image = New Bitmap(Line)
                     L_image.Text = "Image: " & Line
+                    Image_in_use = L_image.Text
                     Pic_Sample.Image = Pic_buf.Image.Clone
                     ' The canvas is rebuilt because its size depends on the new picture.
                     Reset_game_image()
@@ -510,6 +512,7 @@ Public Class MRMain
                     Pic_buf.Image = New Bitmap(file_i)      'Set the default image into the solution picture
                     Pic_Sample.Image = New Bitmap(file_i)   'Set the default image in the sample picture
                     L_image.Text = "Image: " & file_i
+                    Image_in_use = L_image.Text
                 End If
                 'Adds a opion in en listview control
                 archivo = file_i.Remove(0, dir1.Length)
@@ -529,6 +532,7 @@ Public Class MRMain
             ' Only the game picture changes here. The preview and label were already set when the
             ' item was selected.
             Pic_buf.Image = New Bitmap(dir1)
+            Image_in_use = "Image: " & dir1
             Reset_game_image()
             Draw_all_Cell()
         Else
@@ -597,6 +601,7 @@ Public Class MRMain
             Pic_buf.Image = New Bitmap(MROpen1.FileName)
             Pic_Sample.Image = New Bitmap(MROpen1.FileName)
             L_image.Text = "Image: " & MROpen1.FileName
+            Image_in_use = L_image.Text
             Reset_game_image()
             Draw_all_Cell()
         End If

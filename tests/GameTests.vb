@@ -121,7 +121,9 @@ Public Class GameTests
             Game.List_Files.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "picked.jpg").Selected = True
             Assert.Equal("Image: " & picture, Game.L_image.Text)
             Assert.Equal(New Size(60, 40), Game.Pic_Sample.Image.Size)
+            Assert.Equal("Image: " & Path.Combine(ProgramFolder, "images", "blank.jpg"), Saved()(3))
             GetType(MRMain).GetMethod("b_background_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Game, {Nothing, EventArgs.Empty})
+            Assert.Equal("Image: " & picture, Saved()(3))
             Assert.Equal(New Size(60, 40), Game.Pic_buf.Image.Size)
             Assert.Equal(New Size(110, 90), Game.Pic_Game.Image.Size)
         Finally
