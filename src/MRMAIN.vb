@@ -99,8 +99,8 @@ Public Class MRMain
 
                 'Draw border in the screen.
                 If borders Then
-                    Game_OBJ.DrawRectangle(New Pen(Color.White, 1), 25 + (xf * X_frame), 25 + (yf * Y_frame), X_frame + 1, Y_frame + 1)
-                    Game_OBJ.DrawRectangle(New Pen(Color.Black, 1), 26 + (xf * X_frame), 26 + (yf * Y_frame), X_frame - 1, Y_frame - 1)
+                    Game_OBJ.DrawRectangle(Pens.White, 25 + (xf * X_frame), 25 + (yf * Y_frame), X_frame + 1, Y_frame + 1)
+                    Game_OBJ.DrawRectangle(Pens.Black, 26 + (xf * X_frame), 26 + (yf * Y_frame), X_frame - 1, Y_frame - 1)
                 End If
 
             Next
@@ -125,7 +125,7 @@ Public Class MRMain
     Public Sub Draw_Arrows()
         'Draw an arrow at both ends of every row and column, in the zones where MouseDown looks for clicks.
         Dim W_p, H_p, i, xq, yq As Integer
-        Dim Arrow_brush As New SolidBrush(Color.DarkBlue)
+        Dim Arrow_brush As Brush = Brushes.DarkBlue
 
         W_p = Pic_buf.Image.Width / (SQ_Size + 1)           'Calculate the width of the squares
         H_p = Pic_buf.Image.Height / (SQ_Size + 1)          'Calculate the height of the squares
@@ -264,7 +264,10 @@ Public Class MRMain
     Public Sub Reset_game_image()
         'Reset the picture buffer
 
+        Dim Old_image As Image = Pic_Game.Image
         Pic_Game.Image = New Bitmap(Pic_buf.Image.Width + 50, Pic_buf.Image.Height + 50)
+        If Game_OBJ IsNot Nothing Then Game_OBJ.Dispose()       'Release the previous canvas
+        If Old_image IsNot Nothing Then Old_image.Dispose()
         Game_OBJ = Graphics.FromImage(Pic_Game.Image)           'Get the different object
 
     End Sub
