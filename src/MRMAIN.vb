@@ -8,15 +8,12 @@ Public Class MRMain
     Dim Image_in_use As String = "Image:"   'Picture of the current game, as Save_Game writes it
 
     Private Sub MRMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim t As ListView
         Me.Text = "CALVINEX CrossPuzzle"
         ' Everything else waits for the license check. If it fails, no game is started.
         If MRLicense.Lic_Check(True, Me.Text) Then
             Get_files_images()                  'Get the images in the directory
             MRScore.Create_Score()              'Creates/check the existence of the score file.
-            t = L_Score                         'Convert interface list in a formal list
-            MRScore.Get_Score(t)                  'Get the score in the L_score listview
-            L_Score = t
+            MRScore.Get_Score(L_Score)          'Get the score in the L_score listview
             new_Game(5)                         'Start a new game
             Draw_all_Cell()                     'Draw to screen all buffer
         End If
