@@ -479,7 +479,7 @@ Public Class MRMain
     ''' <summary>
     ''' Puts the board in solved order. The next draw records the win if any moves were made.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bwin.Click
+    Private Sub Bwin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bwin.Click
         Dim i As Integer
         Dim x, y As Integer
 
