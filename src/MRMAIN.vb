@@ -60,7 +60,7 @@ Public Class MRMain
     Public Sub Draw_all_Cell()
         'Draw the complete square.
 
-        Dim x_col, i As Integer
+        Dim x_col As Integer
         Dim X_frame, Y_frame As Single
         Dim Curr_size As Rectangle
         Dim x, y As Integer
@@ -81,12 +81,11 @@ Public Class MRMain
             For xf = 0 To SQ_Size
 
                 x = SQ(xf, yf)
-                i += 1
                 x = x - 1
                 ' A cell value n holds the source tile at row (n-1) \ N and column (n-1) Mod N,
                 ' where N = SQ_Size + 1. Example for a 4 x 4 board: 10 gives row 2, column 1.
                 y = Int(x / (SQ_Size + 1))
-                x_col = Int(x Mod (SQ_Size + 1))
+                x_col = x Mod (SQ_Size + 1)
                 ' The source rectangle is one pixel larger than a cell to cover gaps left by
                 ' rounding.
                 Curr_size = New Rectangle(x_col * X_frame, y * Y_frame, X_frame + 1, Y_frame + 1)
@@ -353,7 +352,6 @@ Public Class MRMain
     End Sub
 
     Private Sub M_Game_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_Save.Click
-        Dim dir1 As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim dr As DialogResult
         dr = MRSave1.ShowDialog
         If dr = DialogResult.OK Then
