@@ -559,7 +559,7 @@ Public Class MRMain
         'Scramble the cross hashtable
         Dim i As Integer
         Dim x, y As Integer
-        Dim double_aux As Single
+        Dim direction As Single
         Dim xa, ya As Integer
         Dim Valor As Integer
 
@@ -578,14 +578,14 @@ Public Class MRMain
         For i = 0 To 50
             ' The value lies in [1, 4) and is rounded to a whole direction code 1 to 4 when passed
             ' as an Integer, so 2.6 becomes 3.
-            double_aux = Rnd() * 3 + 1                          'Get the method
+            direction = Rnd() * 3 + 1                           'Get the method
             ' The product is rounded into 0 to SQ_Size, which keeps every row and column index in
             ' range.
             xa = Rnd() * SQ_Size                                'Get the x coordinate
             ya = Rnd() * SQ_Size                                'Get the y coordinate
             ' Only real row and column shifts are applied, so every scrambled board can be shifted
             ' back to the solved order.
-            MovePieces(double_aux, xa, ya)                    'Move the pieces
+            MovePieces(direction, xa, ya)                     'Move the pieces
         Next
 
         Draw_all_Cell()
